@@ -300,10 +300,10 @@ Public Class Main_frm
         ' Unchecking the other boxes runs their handlers, and each sends the gain-off frame and
         ' sets gain_on to 0. Only a box that was checked raises the event. This box's own frame
         ' and gain_on are set afterwards, so they win.
-        CheckBox4.Checked = False
-        CheckBox5.Checked = False
-        CheckBox6.Checked = False
         If CheckBox3.Checked = True Then
+            CheckBox4.Checked = False
+            CheckBox5.Checked = False
+            CheckBox6.Checked = False
 
             BufferOut(0) = 0
             BufferOut(1) = &H7E
@@ -331,10 +331,10 @@ Public Class Main_frm
 
     Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         Timer1.Stop()
-        CheckBox3.Checked = False
-        CheckBox5.Checked = False
-        CheckBox6.Checked = False
         If CheckBox4.Checked = True Then
+            CheckBox3.Checked = False
+            CheckBox5.Checked = False
+            CheckBox6.Checked = False
 
             BufferOut(0) = 0
             BufferOut(1) = &H7E
@@ -360,10 +360,10 @@ Public Class Main_frm
 
     Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.CheckedChanged
         Timer1.Stop()
-        CheckBox3.Checked = False
-        CheckBox4.Checked = False
-        CheckBox6.Checked = False
         If CheckBox5.Checked = True Then
+            CheckBox3.Checked = False
+            CheckBox4.Checked = False
+            CheckBox6.Checked = False
 
             BufferOut(0) = 0
             BufferOut(1) = &H7E
@@ -389,10 +389,10 @@ Public Class Main_frm
 
     Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
         Timer1.Stop()
-        CheckBox4.Checked = False
-        CheckBox5.Checked = False
-        CheckBox3.Checked = False
         If CheckBox6.Checked = True Then
+            CheckBox4.Checked = False
+            CheckBox5.Checked = False
+            CheckBox3.Checked = False
 
             BufferOut(0) = 0
             BufferOut(1) = &H7E
@@ -501,6 +501,7 @@ Public Class Main_frm
     End Sub
 
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
+        Timer.Stop()
         Timer1.Start()
     End Sub
 
