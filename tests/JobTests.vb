@@ -158,7 +158,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_SlottedLinePairGivesVswr()
+    Public Sub Job08_SlottedLinePairsGiveVswr()
         Start("250")
         Check("CheckBox1", True)
         Assert.True(Ctl("Min_Value").Enabled)
@@ -171,6 +171,19 @@ Public Class JobTests
         WaitText("v_max", "06.02")
         Assert.Equal("004.0", Ctl("Label5").Text)
         Assert.Contains(" difference5.97", Ctl("EventLog").Text)
+
+        ' A third Calculate starts a new pair.
+        File.WriteAllText(Board, "1000")
+        Click("Button1")
+        WaitText("v_min", "00.00")
+        Assert.Equal("06.02", Ctl("v_max").Text)
+
+        ' Max by hand ends the pair too, so the next Calculate is a minimum again.
+        Click("Max_value")
+        File.WriteAllText(Board, "250")
+        Click("Button1")
+        WaitText("v_min", "12.00")
+        Assert.Equal("00.00", Ctl("v_max").Text)
 
         Check("CheckBox1", False)
         Assert.False(Ctl("Min_Value").Enabled)
@@ -233,30 +246,6 @@ Public Class JobTests
             Next
         Next
         WaitText("DetectedVolt", "0.791")
-    End Sub
-
-    <Fact>
-    Public Sub SlottedLinePairsStartAgain()
-        Start("250")
-        Check("CheckBox1", True)
-        Click("Button1")
-        WaitText("v_min", "12.00")
-        File.WriteAllText(Board, "500")
-        Click("Button1")
-        WaitText("v_max", "06.02")
-
-        ' A third Calculate starts a new pair.
-        File.WriteAllText(Board, "1000")
-        Click("Button1")
-        WaitText("v_min", "00.00")
-        Assert.Equal("06.02", Ctl("v_max").Text)
-
-        ' Max by hand ends the pair too, so the next Calculate is a minimum again.
-        Click("Max_value")
-        File.WriteAllText(Board, "250")
-        Click("Button1")
-        WaitText("v_min", "12.00")
-        Assert.Equal("00.00", Ctl("v_max").Text)
     End Sub
 
 End Class
