@@ -132,17 +132,21 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job06_GainBlocksSwitchTheGain()
-        Start("250")
-        Check("CheckBox3", True)
-        WaitText("DetectedVolt", "0.791")
+        Start("25")
+        ' Each box checked while the one before it is: it alone stays checked, and its own frame
+        ' goes out last, so the level follows its gain.
+        Dim boxes() As String = {"CheckBox3", "CheckBox4", "CheckBox5", "CheckBox6"}
+        Dim levels() As String = {"0.079", "0.250", "0.791", "2.500"}
+        For i As Integer = 0 To 3
+            Check(boxes(i), True)
+            For Each other As String In boxes
+                Assert.Equal(other = boxes(i), CType(Ctl(other), CheckBox).Checked)
+            Next
+            WaitText("DetectedVolt", levels(i))
+        Next
 
-        Check("CheckBox4", True)
-        Assert.False(CType(Ctl("CheckBox3"), CheckBox).Checked)
-        Assert.True(CType(Ctl("CheckBox4"), CheckBox).Checked)
-        WaitText("DetectedVolt", "2.500")
-
-        Check("CheckBox4", False)
-        WaitText("DetectedVolt", "0.250")
+        Check("CheckBox6", False)
+        WaitText("DetectedVolt", "0.025")
     End Sub
 
     <Fact>
@@ -233,19 +237,6 @@ Public Class JobTests
 
         Assert.True(Form.IsDisposed)
         Assert.Equal(0, hidGetHandle(&H1235, 2))
-    End Sub
-
-    <Fact>
-    Public Sub GainBoxesAreExclusive()
-        Start("250")
-        Dim boxes() As String = {"CheckBox3", "CheckBox4", "CheckBox5", "CheckBox6", "CheckBox3"}
-        For Each box As String In boxes
-            Check(box, True)
-            For Each other As String In boxes
-                Assert.Equal(other = box, CType(Ctl(other), CheckBox).Checked)
-            Next
-        Next
-        WaitText("DetectedVolt", "0.791")
     End Sub
 
 End Class
