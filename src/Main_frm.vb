@@ -12,7 +12,7 @@ Public Class Main_frm
     Dim wipper As Integer = 75
     Dim temp_w As Integer = 0
     Dim prev_wipper As Integer = &HFF
-    Dim previous_level As Integer = 0
+    Dim previous_level As Double = 0
     Dim level_temp As Integer = 0
     Dim gain As Char = "e"
     Dim gain_block As Integer = 0
@@ -197,9 +197,7 @@ Public Class Main_frm
             If CheckBox1.Checked = True Then
                 level_temp = level_temp + 1
                 If level_temp < 2 Then
-                    ' previous_level is an Integer, so the minimum is rounded to whole dB before
-                    ' the difference is taken.
-                    previous_level = Math.Round(y)
+                    previous_level = y
                     v_min.Text = Format(previous_level, "00.00")
                 End If
 
@@ -256,11 +254,11 @@ Public Class Main_frm
         Dim wipper_value1(4) As Integer
         Dim n As Integer
 
-        n = System.Convert.ToInt16(ref_voltage.Text)
+        If Not Int16.TryParse(ref_voltage.Text, n) Then Exit Sub
 
         ' Digits are stored least significant first, and positions with no digit stay 0. Example:
-        ' "25" is sent as '0','0','2','5'. Only four digits are sent. ToInt16 throws on text that
-        ' is not a whole number within Int16 range.
+        ' "25" is sent as '0','0','2','5'. Only four digits are sent. Text that is not a whole
+        ' number within Int16 range sends nothing.
         Do While (n <> 0)
 
             wipper_value1(r) = n Mod 10

@@ -115,6 +115,13 @@ Public Class JobTests
 
         Click("Button1")
         WaitText("PdBm", "18.08")
+
+        ' Text that is not a whole number sends nothing, so the reference stays 2000 mV.
+        Ctl("ref_voltage").Text = "2.5"
+        Click("Button3")
+        Click("Button1")
+        Pump(Function() Ctl("PdBm").Text <> "18.08", 1)
+        Assert.Equal("18.08", Ctl("PdBm").Text)
     End Sub
 
     <Fact>
@@ -169,12 +176,12 @@ Public Class JobTests
         Assert.True(Ctl("Max_value").Enabled)
 
         Click("Button1")
-        WaitText("v_min", "12.00")
+        WaitText("v_min", "12.06")
         File.WriteAllText(Board, "500")
         Click("Button1")
         WaitText("v_max", "06.02")
         Assert.Equal("004.0", Ctl("Label5").Text)
-        Assert.Contains(" difference5.97", Ctl("EventLog").Text)
+        Assert.Contains(" difference6.03", Ctl("EventLog").Text)
 
         ' A third Calculate starts a new pair.
         File.WriteAllText(Board, "1000")
@@ -186,7 +193,7 @@ Public Class JobTests
         Click("Max_value")
         File.WriteAllText(Board, "250")
         Click("Button1")
-        WaitText("v_min", "12.00")
+        WaitText("v_min", "12.06")
         Assert.Equal("00.00", Ctl("v_max").Text)
 
         Check("CheckBox1", False)
