@@ -245,8 +245,7 @@ Public Class Main_frm
         BufferOut(1) = &H7E
         BufferOut(2) = &H70
         BufferOut(3) = &H21
-        ' The literal 2 equals ProductID. Keep them matched if the product ID changes.
-        hidWriteEx(VendorID, 2, BufferOut(0))
+        hidWriteEx(VendorID, ProductID, BufferOut(0))
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -276,7 +275,7 @@ Public Class Main_frm
         BufferOut(5) = AscW(wipper_value1(1))
         BufferOut(6) = AscW(wipper_value1(0))
         BufferOut(7) = &H21
-        hidWriteEx(VendorID, 2, BufferOut(0))
+        hidWriteEx(VendorID, ProductID, BufferOut(0))
 
         Button1.Enabled = True
     End Sub
@@ -288,7 +287,7 @@ Public Class Main_frm
         BufferOut(1) = &H7E
         BufferOut(2) = &H73
         BufferOut(3) = &H21
-        hidWriteEx(VendorID, 2, BufferOut(0))
+        hidWriteEx(VendorID, ProductID, BufferOut(0))
         Timer1.Stop()
 
     End Sub
@@ -308,7 +307,7 @@ Public Class Main_frm
             BufferOut(2) = &H67
             BufferOut(3) = &H61
             BufferOut(4) = &H21
-            hidWriteEx(VendorID, 2, BufferOut(0))
+            hidWriteEx(VendorID, ProductID, BufferOut(0))
             gain_on = 10
         End If
 
@@ -319,7 +318,7 @@ Public Class Main_frm
             BufferOut(2) = &H67
             BufferOut(3) = &H65
             BufferOut(4) = &H21
-            hidWriteEx(VendorID, 2, BufferOut(0))
+            hidWriteEx(VendorID, ProductID, BufferOut(0))
             gain_on = 0
         End If
         ' Polling does not resume at once. Timer restarts Timer1 on its next tick, about one
@@ -339,7 +338,7 @@ Public Class Main_frm
             BufferOut(2) = &H67
             BufferOut(3) = &H62
             BufferOut(4) = &H21
-            hidWriteEx(VendorID, 2, BufferOut(0))
+            hidWriteEx(VendorID, ProductID, BufferOut(0))
             gain_on = 20
         End If
 
@@ -350,7 +349,7 @@ Public Class Main_frm
             BufferOut(2) = &H67
             BufferOut(3) = &H65
             BufferOut(4) = &H21
-            hidWriteEx(VendorID, 2, BufferOut(0))
+            hidWriteEx(VendorID, ProductID, BufferOut(0))
             gain_on = 0
         End If
         Timer.Start()
@@ -368,7 +367,7 @@ Public Class Main_frm
             BufferOut(2) = &H67
             BufferOut(3) = &H63
             BufferOut(4) = &H21
-            hidWriteEx(VendorID, 2, BufferOut(0))
+            hidWriteEx(VendorID, ProductID, BufferOut(0))
             gain_on = 30
         End If
 
@@ -379,7 +378,7 @@ Public Class Main_frm
             BufferOut(2) = &H67
             BufferOut(3) = &H65
             BufferOut(4) = &H21
-            hidWriteEx(VendorID, 2, BufferOut(0))
+            hidWriteEx(VendorID, ProductID, BufferOut(0))
             gain_on = 0
         End If
         Timer.Start()
@@ -397,7 +396,7 @@ Public Class Main_frm
             BufferOut(2) = &H67
             BufferOut(3) = &H64
             BufferOut(4) = &H21
-            hidWriteEx(VendorID, 2, BufferOut(0))
+            hidWriteEx(VendorID, ProductID, BufferOut(0))
             gain_on = 40
         End If
 
@@ -407,7 +406,7 @@ Public Class Main_frm
             BufferOut(2) = &H67
             BufferOut(3) = &H65
             BufferOut(4) = &H21
-            hidWriteEx(VendorID, 2, BufferOut(0))
+            hidWriteEx(VendorID, ProductID, BufferOut(0))
             gain_on = 0
         End If
         Timer.Start()
@@ -458,7 +457,7 @@ Public Class Main_frm
         BufferOut(4) = AscW(wipper_value1(1))
         BufferOut(5) = AscW(wipper_value1(0))
         BufferOut(6) = &H21
-        hidWriteEx(VendorID, 2, BufferOut(0))
+        hidWriteEx(VendorID, ProductID, BufferOut(0))
 
         Timer1.Start()
     End Sub
