@@ -120,7 +120,6 @@ Public Class Main_frm
     ' This could be called instead of the On Plugged and Unplugged.
     ' ----------------------------------------------------------------- 
     Public Sub OnChanged()
-        Dim handle As Integer = hidGetHandle(VendorID, ProductID)
         hidSetReadNotify(hidGetHandle(VendorID, ProductID), True)
 
     End Sub
@@ -131,9 +130,8 @@ Public Class Main_frm
     Public Sub OnRead(ByVal pHandle As Integer)
 
         ' ---------------------------------------------------------------------------------
-        ' This reads the data from the device and copies it to the InputBuffer object.
+        ' This reads the data from the device and copies it to BufferIn.
         ' ---------------------------------------------------------------------------------
-        Dim len As Integer = 1
         If hidRead(pHandle, BufferIn(0)) Then
             checkframetype()
         End If
@@ -144,12 +142,9 @@ Public Class Main_frm
 
     Private Sub checkframetype()
 
-        Dim i As Integer
-        Dim indx As Double = 1
-        Dim z As Integer = 1
+        Dim indx As Integer = 1
         Dim x As Double = 0
         Dim y As Double = 0
-        Dim wipper_vale(3) As Integer
 
         '// check Frame is standard measure frame and display in progrss bar 
         If (Convert.ToChar(BufferIn(indx)) = "~") And (Convert.ToChar(BufferIn(indx + 1)) = "v") And (Convert.ToChar(BufferIn(indx + 6)) = "!") Then
@@ -163,10 +158,9 @@ Public Class Main_frm
             adc_value = (adc_value * 10) + (BufferIn(indx + 5) - 48)
 
 
-            i = CInt(adc_value)
             ' The designer sets this bar's Maximum to 5000, so readings are expected within
             ' 0..5000.
-            MyVerticalProgessBar1.Value = i
+            MyVerticalProgessBar1.Value = adc_value
 
             DetectedVolt.Text = Format(adc_value / 1000, "0.000")
         End If
@@ -413,9 +407,8 @@ Public Class Main_frm
     End Sub
 
     Private Sub check_frame()
-        Dim y As Double = 0
-        ' Only myStr(0) is tested for '~'. y is 0 here, so it indexes the first byte.
-        If Convert.ToChar(myStr(y)) = "~" Then
+        ' Only myStr(0) is tested for '~'.
+        If Convert.ToChar(myStr(0)) = "~" Then
             Frame_ok = 1
         Else
             Frame_ok = 0
