@@ -244,7 +244,7 @@ Public Class Main_frm
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim r As Integer = 0
-        Dim wipper_value1(4) As Integer
+        Dim ref_digits(4) As Integer
         Dim n As Integer
 
         If Not Int16.TryParse(ref_voltage.Text, n) Then Exit Sub
@@ -254,7 +254,7 @@ Public Class Main_frm
         ' number within Int16 range sends nothing.
         Do While (n <> 0)
 
-            wipper_value1(r) = n Mod 10
+            ref_digits(r) = n Mod 10
             n \= 10
             r += 1
 
@@ -264,10 +264,10 @@ Public Class Main_frm
         BufferOut(1) = &H7E
         BufferOut(2) = &H72
         ' AscW of an Integer digit sends its ASCII character. For example, 7 is sent as '7'.
-        BufferOut(3) = AscW(wipper_value1(3))
-        BufferOut(4) = AscW(wipper_value1(2))
-        BufferOut(5) = AscW(wipper_value1(1))
-        BufferOut(6) = AscW(wipper_value1(0))
+        BufferOut(3) = AscW(ref_digits(3))
+        BufferOut(4) = AscW(ref_digits(2))
+        BufferOut(5) = AscW(ref_digits(1))
+        BufferOut(6) = AscW(ref_digits(0))
         BufferOut(7) = &H21
         hidWriteEx(VendorID, ProductID, BufferOut(0))
 
@@ -420,7 +420,7 @@ Public Class Main_frm
         Dim r As Integer
         Dim wipper As Decimal
         Dim n As Integer
-        Dim wipper_value1(2) As Integer
+        Dim wipper_digits(2) As Integer
         Timer1.Stop()
         wipper = Wipper_value.Value
         ' Same curve as the gain frame. Example: 75 gives 20*log10(256/76) = 10.55 dB, and 255
@@ -437,7 +437,7 @@ Public Class Main_frm
         ' first. Example: 75 is sent as '0','7','5'.
         Do While (n <> 0)
 
-            wipper_value1(r) = n Mod 10
+            wipper_digits(r) = n Mod 10
             n \= 10
             r += 1
 
@@ -446,9 +446,9 @@ Public Class Main_frm
         BufferOut(0) = 0
         BufferOut(1) = &H7E
         BufferOut(2) = &H6D
-        BufferOut(3) = AscW(wipper_value1(2))
-        BufferOut(4) = AscW(wipper_value1(1))
-        BufferOut(5) = AscW(wipper_value1(0))
+        BufferOut(3) = AscW(wipper_digits(2))
+        BufferOut(4) = AscW(wipper_digits(1))
+        BufferOut(5) = AscW(wipper_digits(0))
         BufferOut(6) = &H21
         hidWriteEx(VendorID, ProductID, BufferOut(0))
 
