@@ -1,9 +1,9 @@
 ''' <summary>
-''' One test a job of ../shared/jobs.md, then the rules the jobs rest on. Each test runs Main_frm
+''' One test for each thing the meter does, then the rules those rest on. Each test runs Main_frm
 ''' as the program does: the HIDDLLInterface module, and the stand-in board of stubs/mcHID,
 ''' plugged while the board file that VSWR_BOARD names exists.
 ''' </summary>
-Public Class JobTests
+Public Class Main_frmTests
     Implements IDisposable
 
     Private Declare Function hidGetHandle Lib "mcHID.dll" (ByVal pVendorID As Integer, ByVal pProductID As Integer) As Integer
@@ -68,7 +68,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job01_StartShowsWindowWithNoDevice()
+    Public Sub StartShowsWindowWithNoDevice()
         Start(Nothing)
         Pump(Function() False, 0.6)
 
@@ -80,7 +80,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_PluggedBoardConnects()
+    Public Sub PluggedBoardConnects()
         File.WriteAllText(Board, "250")
         Form = New Main_frm()
         Form.Show()
@@ -94,7 +94,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_LiveLevelShowsVoltsAndFillsBarFromBottom()
+    Public Sub LiveLevelShowsVoltsAndFillsBarFromBottom()
         Start("250")
         Dim bar As MyVerticalProgessBar = CType(Ctl("MyVerticalProgessBar1"), MyVerticalProgessBar)
         Assert.Equal(250, bar.Value)
@@ -107,7 +107,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_VrefSetsTheBoardsReference()
+    Public Sub VrefSetsTheBoardsReference()
         Start("250")
         Ctl("ref_voltage").Text = "2000"
         Click("Button3")
@@ -125,7 +125,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job05_CalculateShowsSignalLevel()
+    Public Sub CalculateShowsSignalLevel()
         Start("250")
         Click("Button1")
         Assert.Equal("calculating....", Ctl("Label1").Text)
@@ -138,7 +138,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_GainBlocksSwitchTheGain()
+    Public Sub GainBlocksSwitchTheGain()
         Start("25")
         ' Each box checked while the one before it is: it alone stays checked, and its own frame
         ' goes out last, so the level follows its gain.
@@ -157,7 +157,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_WiperShowsAndSetsItsGain()
+    Public Sub WiperShowsAndSetsItsGain()
         Start("250")
         CType(Ctl("Wipper_value"), NumericUpDown).Value = 75
         Assert.Equal("10.55", Ctl("Label2").Text)
@@ -169,7 +169,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_SlottedLinePairsGiveVswr()
+    Public Sub SlottedLinePairsGiveVswr()
         Start("250")
         Check("CheckBox1", True)
         Assert.True(Ctl("Min_Value").Enabled)
@@ -202,7 +202,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_MinAndMaxByHand()
+    Public Sub MinAndMaxByHand()
         Start("250")
         Check("CheckBox1", True)
         Check("CheckBox4", True)
@@ -217,7 +217,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_UnpluggedBoardStopsPollingAndReconnects()
+    Public Sub UnpluggedBoardStopsPollingAndReconnects()
         Start("250")
         ' A gain box restarts polling through Timer; that must not outlast the unplug.
         Check("CheckBox3", True)
@@ -237,7 +237,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_ExitClosesAndDisconnects()
+    Public Sub ExitClosesAndDisconnects()
         Start("250")
         Dim file As ToolStripMenuItem = CType(CType(Ctl("MenuStrip"), MenuStrip).Items("FileToolStripMenuItem"), ToolStripMenuItem)
         file.DropDownItems("ExitToolStripMenuItem").PerformClick()
